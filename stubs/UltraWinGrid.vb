@@ -174,6 +174,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         ' Shows Source in the view, and the summaries of its rows, again whenever they change.
         Friend Sub Bind(Source As BindingSource)
+            If Me.Source IsNot Nothing Then RemoveHandler Me.Source.ListChanged, AddressOf ShowSummaries
             Me.Source = Source
             View.DataSource = Source
             AddHandler Source.ListChanged, AddressOf ShowSummaries
