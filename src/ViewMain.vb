@@ -7,12 +7,12 @@ Public Class ViewMain
         ' Must run before the summaries, whose bands and columns come from this binding.
         Me.InitDataSource()
 
-        ugExample.DisplayLayout.Override.AllowAddNew = CType(7, AllowAddNew)
+        ugExample.DisplayLayout.Override.AllowAddNew = AllowAddNew.FixedAddRowOnTop
 
-        ugExample.DisplayLayout.Bands(0).Summaries.Add(CType(1, SummaryType), ugExample.DisplayLayout.Bands(0).Columns("id"))
-        ugExample.DisplayLayout.Bands(0).Summaries.Add(CType(1, SummaryType), ugExample.DisplayLayout.Bands(0).Columns("price"))
+        ugExample.DisplayLayout.Bands(0).Summaries.Add(SummaryType.Sum, ugExample.DisplayLayout.Bands(0).Columns("id"))
+        ugExample.DisplayLayout.Bands(0).Summaries.Add(SummaryType.Sum, ugExample.DisplayLayout.Bands(0).Columns("price"))
 
-        ugExample.DisplayLayout.Bands(1).Summaries.Add(CType(1, SummaryType), ugExample.DisplayLayout.Bands(1).Columns("parent_id"))
+        ugExample.DisplayLayout.Bands(1).Summaries.Add(SummaryType.Sum, ugExample.DisplayLayout.Bands(1).Columns("parent_id"))
 
 
     End Sub
